@@ -4,6 +4,7 @@ Public Class MainFormTests
 
     Private Shared ReadOnly Defaults() As String = {"Resolution=1024x768", "vSync=Default", "Fullscreen=Yes", "TextureDetail=VeryHigh", "AASamples=Off", "Anisotropy=Off", "FrameRate=60", "ViewDistance=High", "Clouds=MovingHigh", "Particles=High", "Models=Detailed", "Sound=5", "Music=5", "Gamepad=0", "0", "0 1 2 3 0 1 2 3", "38 40 37 39 90 88 67 80", "0", "-1 0 0", "EnableS3TC=Yes", "useShaders=Yes"}
     Private Shared ReadOnly Custom() As String = {"Resolution=1280x720", "vSync=No", "Fullscreen=No", "TextureDetail=Medium", "AASamples=4", "Anisotropy=8", "FrameRate=30", "ViewDistance=Low", "Clouds=Static", "Particles=Off", "Models=Simple", "Sound=2", "Music=7", "Gamepad=1", "1", "3 2 1 0 3 2 1 0", "87 83 65 68 32 16 17 27", "1", "0 1 1", "EnableS3TC=No", "useShaders=No"}
+    Private Shared ReadOnly CustomText As String = String.Join(ControlChars.CrLf, Custom)
 
     ' Makes a new empty working folder, with a settings file of the given lines unless there are none.
     Private Function NewFolder(ByVal ParamArray Lines() As String) As String
@@ -86,7 +87,7 @@ Public Class MainFormTests
             Assert.Equal(Details, DetailBoxes.Select(Function(Name) Box(Form, Name).Text))
             Assert.Equal(New String() {"1280x720", "No", "No", "30", "4", "8"}, KeptBoxes.Select(Function(Name) Box(Form, Name).Text))
         End Using
-        Assert.Equal(String.Join(ControlChars.CrLf, Custom), Settings())
+        Assert.Equal(CustomText, Settings())
     End Sub
 
     ' Runs ChildProcess in a folder holding the Custom settings file and the given game files.
@@ -122,7 +123,7 @@ Public Class MainFormTests
     <InlineData()>
     Public Sub DiscardAndLaunchStartsWhatIsThereWithTheOldFile(ByVal ParamArray Games() As String)
         Assert.Equal(0, RunChild("DiscardAndLaunchButton", Games))
-        Assert.Equal(String.Join(ControlChars.CrLf, Custom), Settings())
+        Assert.Equal(CustomText, Settings())
         If Games.Length = 0 Then
             Assert.False(File.Exists("game-record.txt"))
         Else
@@ -133,6 +134,6 @@ Public Class MainFormTests
     <Fact>
     Public Sub CloseEndsWithoutSaving()
         Assert.Equal(0, RunChild("CloseButton"))
-        Assert.Equal(String.Join(ControlChars.CrLf, Custom), Settings())
+        Assert.Equal(CustomText, Settings())
     End Sub
 End Class
