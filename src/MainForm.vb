@@ -3,7 +3,7 @@ Imports System.IO
 
 Public Class MainForm
 
-    <DllImport("user32.dll", EntryPoint:="SetFocus", ExactSpelling:=True, CharSet:=CharSet.Ansi, SetLastError:=True)> Public Shared Function SetFocusAPI(ByVal hWnd As Long) As Long
+    <DllImport("user32.dll", EntryPoint:="SetFocus", ExactSpelling:=True, CharSet:=CharSet.Ansi, SetLastError:=True)> Public Shared Function SetFocusAPI(ByVal hWnd As IntPtr) As IntPtr
     End Function 'SetFocusAPI
 
     Private ExtraLine1 As String = "Sound=5"
@@ -53,7 +53,7 @@ Public Class MainForm
         End If
 
         myProcess.Start()
-        SetFocusAPI(myProcess.Handle)
+        SetFocusAPI(myProcess.MainWindowHandle)
         End
     End Sub
 
@@ -73,8 +73,9 @@ Public Class MainForm
         ConfigText += "vSync=" + vSyncBox.Text + ControlChars.CrLf
         ConfigText += "Fullscreen=" + FullScreenBox.Text + ControlChars.CrLf
         ConfigText += "TextureDetail=" + TextureBox.Text + ControlChars.CrLf
-        ConfigText += "AASamples=" + AABox.Text + ControlChars.CrLf
-        ConfigText += "Anisotropy=" + AnisoBox.Text + ControlChars.CrLf
+        ' The form shows Off, while the file stores the number 1.
+        ConfigText += "AASamples=" + If(AABox.Text = "Off", "1", AABox.Text) + ControlChars.CrLf
+        ConfigText += "Anisotropy=" + If(AnisoBox.Text = "Off", "1", AnisoBox.Text) + ControlChars.CrLf
         ConfigText += "FrameRate=" + FrameRateBox.Text + ControlChars.CrLf
         ConfigText += "ViewDistance=" + ViewBox.Text + ControlChars.CrLf
         ConfigText += "Clouds=" + CloudsBox.Text + ControlChars.CrLf

@@ -2,7 +2,7 @@ Imports WindowsApplication1
 
 Public Class MainFormTests
 
-    Private Shared ReadOnly Defaults() As String = {"Resolution=1024x768", "vSync=Default", "Fullscreen=Yes", "TextureDetail=VeryHigh", "AASamples=Off", "Anisotropy=Off", "FrameRate=60", "ViewDistance=High", "Clouds=MovingHigh", "Particles=High", "Models=Detailed", "Sound=5", "Music=5", "Gamepad=0", "0", "0 1 2 3 0 1 2 3", "38 40 37 39 90 88 67 80", "0", "-1 0 0", "EnableS3TC=Yes", "useShaders=Yes"}
+    Private Shared ReadOnly Defaults() As String = {"Resolution=1024x768", "vSync=Default", "Fullscreen=Yes", "TextureDetail=VeryHigh", "AASamples=1", "Anisotropy=1", "FrameRate=60", "ViewDistance=High", "Clouds=MovingHigh", "Particles=High", "Models=Detailed", "Sound=5", "Music=5", "Gamepad=0", "0", "0 1 2 3 0 1 2 3", "38 40 37 39 90 88 67 80", "0", "-1 0 0", "EnableS3TC=Yes", "useShaders=Yes"}
     Private Shared ReadOnly Custom() As String = {"Resolution=1280x720", "vSync=No", "Fullscreen=No", "TextureDetail=Medium", "AASamples=4", "Anisotropy=8", "FrameRate=30", "ViewDistance=Low", "Clouds=Static", "Particles=Off", "Models=Simple", "Sound=2", "Music=7", "Gamepad=1", "1", "3 2 1 0 3 2 1 0", "87 83 65 68 32 16 17 27", "1", "0 1 1", "EnableS3TC=No", "useShaders=No"}
     Private Shared ReadOnly CustomText As String = String.Join(ControlChars.CrLf, Custom)
 
@@ -46,6 +46,8 @@ Public Class MainFormTests
     Public Sub StartShowsTheFileAndSaveKeepsItsOtherLines()
         Dim Lines() As String = CType(Custom.Clone(), String())
         Lines(0) = "Resolution=1x1"
+        Lines(4) = "AASamples=0"
+        Lines(5) = "Anisotropy=1"
         Using Form As MainForm = OpenWith(Lines)
             Assert.Equal("1024x768", Box(Form, "ResolutionBox").Text)
             Assert.Equal("Medium", Box(Form, "TextureBox").Text)
@@ -53,6 +55,7 @@ Public Class MainFormTests
             Click(Form, "SaveButton")
         End Using
         Lines(0) = "Resolution=1024x768"
+        Lines(4) = "AASamples=1"
         Assert.Equal(String.Join(ControlChars.CrLf, Lines), Settings())
     End Sub
 
