@@ -51,10 +51,10 @@ Partial Class MainForm
         Me.CloseButton = New System.Windows.Forms.Button
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
         Me.ResolutionDataSetBindingSource = New System.Windows.Forms.BindingSource(Me.components)
-        Me.Button1 = New System.Windows.Forms.Button
-        Me.Button2 = New System.Windows.Forms.Button
-        Me.Button3 = New System.Windows.Forms.Button
-        Me.Button4 = New System.Windows.Forms.Button
+        Me.LowPresetButton = New System.Windows.Forms.Button
+        Me.MediumPresetButton = New System.Windows.Forms.Button
+        Me.HighPresetButton = New System.Windows.Forms.Button
+        Me.VeryHighPresetButton = New System.Windows.Forms.Button
         Me.Label2 = New System.Windows.Forms.Label
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.Label13 = New System.Windows.Forms.Label
@@ -322,41 +322,41 @@ Partial Class MainForm
         Me.PictureBox1.TabIndex = 29
         Me.PictureBox1.TabStop = False
         '
-        'Button1
+        'LowPresetButton
         '
-        Me.Button1.Location = New System.Drawing.Point(3, 3)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 23)
-        Me.Button1.TabIndex = 30
-        Me.Button1.Text = "Low"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.LowPresetButton.Location = New System.Drawing.Point(3, 3)
+        Me.LowPresetButton.Name = "LowPresetButton"
+        Me.LowPresetButton.Size = New System.Drawing.Size(75, 23)
+        Me.LowPresetButton.TabIndex = 30
+        Me.LowPresetButton.Text = "Low"
+        Me.LowPresetButton.UseVisualStyleBackColor = True
         '
-        'Button2
+        'MediumPresetButton
         '
-        Me.Button2.Location = New System.Drawing.Point(84, 3)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 23)
-        Me.Button2.TabIndex = 31
-        Me.Button2.Text = "Medium"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.MediumPresetButton.Location = New System.Drawing.Point(84, 3)
+        Me.MediumPresetButton.Name = "MediumPresetButton"
+        Me.MediumPresetButton.Size = New System.Drawing.Size(75, 23)
+        Me.MediumPresetButton.TabIndex = 31
+        Me.MediumPresetButton.Text = "Medium"
+        Me.MediumPresetButton.UseVisualStyleBackColor = True
         '
-        'Button3
+        'HighPresetButton
         '
-        Me.Button3.Location = New System.Drawing.Point(165, 3)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(75, 23)
-        Me.Button3.TabIndex = 32
-        Me.Button3.Text = "High"
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.HighPresetButton.Location = New System.Drawing.Point(165, 3)
+        Me.HighPresetButton.Name = "HighPresetButton"
+        Me.HighPresetButton.Size = New System.Drawing.Size(75, 23)
+        Me.HighPresetButton.TabIndex = 32
+        Me.HighPresetButton.Text = "High"
+        Me.HighPresetButton.UseVisualStyleBackColor = True
         '
-        'Button4
+        'VeryHighPresetButton
         '
-        Me.Button4.Location = New System.Drawing.Point(246, 3)
-        Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(75, 23)
-        Me.Button4.TabIndex = 33
-        Me.Button4.Text = "VeryHigh"
-        Me.Button4.UseVisualStyleBackColor = True
+        Me.VeryHighPresetButton.Location = New System.Drawing.Point(246, 3)
+        Me.VeryHighPresetButton.Name = "VeryHighPresetButton"
+        Me.VeryHighPresetButton.Size = New System.Drawing.Size(75, 23)
+        Me.VeryHighPresetButton.TabIndex = 33
+        Me.VeryHighPresetButton.Text = "VeryHigh"
+        Me.VeryHighPresetButton.UseVisualStyleBackColor = True
         '
         'Label2
         '
@@ -370,11 +370,11 @@ Partial Class MainForm
         'Panel1
         '
         Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel1.Controls.Add(Me.Button1)
+        Me.Panel1.Controls.Add(Me.LowPresetButton)
         Me.Panel1.Controls.Add(Me.Label2)
-        Me.Panel1.Controls.Add(Me.Button2)
-        Me.Panel1.Controls.Add(Me.Button4)
-        Me.Panel1.Controls.Add(Me.Button3)
+        Me.Panel1.Controls.Add(Me.MediumPresetButton)
+        Me.Panel1.Controls.Add(Me.VeryHighPresetButton)
+        Me.Panel1.Controls.Add(Me.HighPresetButton)
         Me.Panel1.Location = New System.Drawing.Point(101, 289)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(324, 45)
@@ -495,10 +495,10 @@ Partial Class MainForm
     Friend WithEvents DiscardAndLaunchButton As System.Windows.Forms.Button
     Friend WithEvents CloseButton As System.Windows.Forms.Button
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents Button3 As System.Windows.Forms.Button
-    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents LowPresetButton As System.Windows.Forms.Button
+    Friend WithEvents MediumPresetButton As System.Windows.Forms.Button
+    Friend WithEvents HighPresetButton As System.Windows.Forms.Button
+    Friend WithEvents VeryHighPresetButton As System.Windows.Forms.Button
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Label13 As System.Windows.Forms.Label

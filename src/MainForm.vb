@@ -242,7 +242,7 @@ Public Class MainForm
     ''' anti-aliasing and anisotropy keep their values. Nothing is written until a save button is
     ''' used.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub LowPresetButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LowPresetButton.Click
         TextureBox.Text = "Low"
         ViewBox.Text = "Low"
         CloudsBox.Text = "Static"
@@ -252,7 +252,7 @@ Public Class MainForm
         ShaderBox.Text = "Off"
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub MediumPresetButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MediumPresetButton.Click
         TextureBox.Text = "Medium"
         ViewBox.Text = "Medium"
         CloudsBox.Text = "MovingLow"
@@ -262,7 +262,7 @@ Public Class MainForm
         ShaderBox.Text = "Off"
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub HighPresetButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HighPresetButton.Click
         TextureBox.Text = "High"
         ViewBox.Text = "High"
         CloudsBox.Text = "MovingHigh"
@@ -275,7 +275,7 @@ Public Class MainForm
     ''' <summary>
     ''' Unlike the other presets, this one turns texture compression off.
     ''' </summary>
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub VeryHighPresetButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VeryHighPresetButton.Click
         TextureBox.Text = "VeryHigh"
         ViewBox.Text = "VeryHigh"
         CloudsBox.Text = "MovingHigh"

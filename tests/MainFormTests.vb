@@ -78,10 +78,10 @@ Public Class MainFormTests
     End Sub
 
     <Theory>
-    <InlineData("Button1", "Low", "Low", "Static", "Low", "Simple", "On", "Off")>
-    <InlineData("Button2", "Medium", "Medium", "MovingLow", "Medium", "Detailed", "On", "Off")>
-    <InlineData("Button3", "High", "High", "MovingHigh", "High", "Detailed", "On", "On")>
-    <InlineData("Button4", "VeryHigh", "VeryHigh", "MovingHigh", "VeryHigh", "Detailed", "Off", "On")>
+    <InlineData("LowPresetButton", "Low", "Low", "Static", "Low", "Simple", "On", "Off")>
+    <InlineData("MediumPresetButton", "Medium", "Medium", "MovingLow", "Medium", "Detailed", "On", "Off")>
+    <InlineData("HighPresetButton", "High", "High", "MovingHigh", "High", "Detailed", "On", "On")>
+    <InlineData("VeryHighPresetButton", "VeryHigh", "VeryHigh", "MovingHigh", "VeryHigh", "Detailed", "Off", "On")>
     Public Sub PresetSetsOnlyTheDetailBoxesAndWritesNothing(ByVal Preset As String, ByVal ParamArray Details() As String)
         Dim DetailBoxes() As String = {"TextureBox", "ViewBox", "CloudsBox", "ParticlesBox", "ModelsBox", "CompressBox", "ShaderBox"}
         Dim KeptBoxes() As String = {"ResolutionBox", "vSyncBox", "FullScreenBox", "FrameRateBox", "AABox", "AnisoBox"}
